@@ -20,6 +20,11 @@ Public Class ClassMEMORIAL
 #Region "Comandos"
     <CommandMethod("MEMORIALGERAL")> Public Sub NewCmd1()
         Dim FRM As New FormMEMORIAL()
+        ' DEPOIS DE GERAR O MEMORIAL, MOSTRA O TEXTO GRAVADO NA PASTA DO DESENHO
+        AddHandler FRM.CMDGERARMEMORIALDOCLSP.Click, Sub()
+                                                          VSXDRV = IO.Path.GetDirectoryName(Application.DocumentManager.MdiActiveDocument.Name) & IO.Path.DirectorySeparatorChar
+                                                          Application.ShowModalDialog(New FORMAJUDA())
+                                                      End Sub
         ' Shown modally, so the command does not return until the report dialog is closed.
         Application.ShowModalDialog(FRM)
     End Sub

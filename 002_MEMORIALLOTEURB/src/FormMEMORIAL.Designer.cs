@@ -4,6 +4,8 @@ namespace MEMORIALLOTEURB
 {
     public partial class FormMEMORIAL : global::System.Windows.Forms.Form
     {
+        private global::System.Windows.Forms.Button _CMDGERARMEMORIALDOCLSP;
+
         public virtual global::System.Windows.Forms.Button CMDGERARMEMORIALDOCLSP
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -30,6 +32,8 @@ namespace MEMORIALLOTEURB
                 }
             }
         }
+
+        private global::System.Windows.Forms.Button _CMDQUADROANALITICO;
 
         public virtual global::System.Windows.Forms.Button CMDQUADROANALITICO
         {
@@ -58,6 +62,8 @@ namespace MEMORIALLOTEURB
             }
         }
 
+        private global::System.Windows.Forms.Button _CMDSALVARDADOS;
+
         public virtual global::System.Windows.Forms.Button CMDSALVARDADOS
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -84,6 +90,8 @@ namespace MEMORIALLOTEURB
                 }
             }
         }
+
+        private global::System.Windows.Forms.Button _CMDSELECIONARPOLILINHA;
 
         public virtual global::System.Windows.Forms.Button CMDSELECIONARPOLILINHA
         {
@@ -112,6 +120,8 @@ namespace MEMORIALLOTEURB
             }
         }
 
+        private global::System.Windows.Forms.Button _CMDABRIRDADOS;
+
         public virtual global::System.Windows.Forms.Button CMDABRIRDADOS
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -139,6 +149,8 @@ namespace MEMORIALLOTEURB
             }
         }
 
+        private global::System.Windows.Forms.GroupBox _GRBOX4;
+
         public virtual global::System.Windows.Forms.GroupBox GRBOX4
         {
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -154,6 +166,84 @@ namespace MEMORIALLOTEURB
             {
                 _GRBOX4 = value;
             }
+        }
+
+        [global::System.Diagnostics.DebuggerStepThrough()]
+        private void InitializeComponent()
+        {
+            GRBOX4 = new global::System.Windows.Forms.GroupBox();
+            CMDSELECIONARPOLILINHA = new global::System.Windows.Forms.Button();
+            CMDGERARMEMORIALDOCLSP = new global::System.Windows.Forms.Button();
+            CMDQUADROANALITICO = new global::System.Windows.Forms.Button();
+            CMDSALVARDADOS = new global::System.Windows.Forms.Button();
+            CMDABRIRDADOS = new global::System.Windows.Forms.Button();
+            GRBOX4.SuspendLayout();
+            SuspendLayout();
+            // 
+            // GRBOX4
+            // 
+            GRBOX4.Controls.Add(CMDSELECIONARPOLILINHA);
+            GRBOX4.Controls.Add(CMDGERARMEMORIALDOCLSP);
+            GRBOX4.Controls.Add(CMDQUADROANALITICO);
+            GRBOX4.Controls.Add(CMDSALVARDADOS);
+            GRBOX4.Controls.Add(CMDABRIRDADOS);
+            GRBOX4.Location = new global::System.Drawing.Point(12, 12);
+            GRBOX4.Name = "GRBOX4";
+            GRBOX4.Size = new global::System.Drawing.Size(200, 200);
+            GRBOX4.TabIndex = 0;
+            GRBOX4.TabStop = false;
+            // 
+            // CMDSELECIONARPOLILINHA
+            // 
+            CMDSELECIONARPOLILINHA.Location = new global::System.Drawing.Point(10, 20);
+            CMDSELECIONARPOLILINHA.Name = "CMDSELECIONARPOLILINHA";
+            CMDSELECIONARPOLILINHA.Size = new global::System.Drawing.Size(180, 28);
+            CMDSELECIONARPOLILINHA.TabIndex = 0;
+            CMDSELECIONARPOLILINHA.Text = "SELECIONAR POLILINHA";
+            // 
+            // CMDGERARMEMORIALDOCLSP
+            // 
+            CMDGERARMEMORIALDOCLSP.Location = new global::System.Drawing.Point(10, 55);
+            CMDGERARMEMORIALDOCLSP.Name = "CMDGERARMEMORIALDOCLSP";
+            CMDGERARMEMORIALDOCLSP.Size = new global::System.Drawing.Size(180, 28);
+            CMDGERARMEMORIALDOCLSP.TabIndex = 1;
+            CMDGERARMEMORIALDOCLSP.Text = "GERAR MEMORIAL";
+            // 
+            // CMDQUADROANALITICO
+            // 
+            CMDQUADROANALITICO.Location = new global::System.Drawing.Point(10, 90);
+            CMDQUADROANALITICO.Name = "CMDQUADROANALITICO";
+            CMDQUADROANALITICO.Size = new global::System.Drawing.Size(180, 28);
+            CMDQUADROANALITICO.TabIndex = 2;
+            CMDQUADROANALITICO.Text = "QUADRO ANALÍTICO";
+            // 
+            // CMDSALVARDADOS
+            // 
+            CMDSALVARDADOS.Location = new global::System.Drawing.Point(10, 125);
+            CMDSALVARDADOS.Name = "CMDSALVARDADOS";
+            CMDSALVARDADOS.Size = new global::System.Drawing.Size(180, 28);
+            CMDSALVARDADOS.TabIndex = 3;
+            CMDSALVARDADOS.Text = "SALVAR DADOS";
+            // 
+            // CMDABRIRDADOS
+            // 
+            CMDABRIRDADOS.Location = new global::System.Drawing.Point(10, 160);
+            CMDABRIRDADOS.Name = "CMDABRIRDADOS";
+            CMDABRIRDADOS.Size = new global::System.Drawing.Size(180, 28);
+            CMDABRIRDADOS.TabIndex = 4;
+            CMDABRIRDADOS.Text = "ABRIR DADOS";
+            // 
+            // FormMEMORIAL
+            // 
+            AutoScaleDimensions = new global::System.Drawing.SizeF(6.0F, 13.0F);
+            AutoScaleMode = global::System.Windows.Forms.AutoScaleMode.Font;
+            ClientSize = new global::System.Drawing.Size(224, 224);
+            Controls.Add(GRBOX4);
+            Name = "FormMEMORIAL";
+            StartPosition = global::System.Windows.Forms.FormStartPosition.CenterScreen;
+            Text = "MEMORIAL";
+            GRBOX4.ResumeLayout(false);
+            ResumeLayout(false);
         }
     }
 }
