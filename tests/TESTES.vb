@@ -5,6 +5,7 @@ Imports MEMORIALLOTES.MEMORIALLOTES
 Imports Xunit
 
 Public Class TESTES
+    Implements IDisposable
     Private ReadOnly PASTA As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Private ReadOnly MEMORIAL As String = Path.Combine(PASTA, "MEMORIAL.TXT")
     Private ReadOnly GERAL As Action = Sub() Call New ClassMEMORIAL().NewCmd1()
@@ -16,6 +17,10 @@ Public Class TESTES
         Directory.CreateDirectory(PASTA)
         File.WriteAllText(Path.Combine(PASTA, "DESENHO.TXT"), "100 100;130 140;160 100")
         ZwSoft.ZwCAD.ApplicationServices.Application.DocumentManager.Open(Path.Combine(PASTA, "DESENHO.TXT"))
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Directory.Delete(PASTA, True)
     End Sub
 
     ' RODA O COMANDO; A CADA TIQUE, A JANELA DE CIMA RECEBE O PRÓXIMO PASSO, E DEPOIS É FECHADA

@@ -91,8 +91,9 @@ namespace MEMORIALLOTEURB
         {
             string ARQUIVO = Path.Combine(Path.GetDirectoryName(Application.DocumentManager.MdiActiveDocument.Name), "DADOS.TXT");
             if (!File.Exists(ARQUIVO)) { MessageBox.Show("ARQUIVO DADOS.TXT NÃO ENCONTRADO."); return; }
-            VERTICES = new List<string>(File.ReadAllLines(ARQUIVO)).ConvertAll(LINHA => new Point2d(
-                double.Parse(LINHA.Split(' ')[0], CultureInfo.InvariantCulture), double.Parse(LINHA.Split(' ')[1], CultureInfo.InvariantCulture)));
+            VERTICES.Clear();
+            foreach (string[] XY in Array.ConvertAll(File.ReadAllLines(ARQUIVO), LINHA => LINHA.Split(' ')))
+                VERTICES.Add(new Point2d(double.Parse(XY[0], CultureInfo.InvariantCulture), double.Parse(XY[1], CultureInfo.InvariantCulture)));
         }
     }
 }
