@@ -59,6 +59,7 @@ Public Class TESTES
             Assert.False(FRM.Visible)
         Next
     End Sub
+
     <Fact> Sub GERAR_MEMORIAL_DA_POLILINHA_SELECIONADA()
         Console.SetIn(New StringReader("1"))
         RODAR(LOTES, CLICAR("CMDSELECIONARPOLILINHA"), CLICAR("CMDGERARMEMORIALDOCLSP"))
