@@ -11,8 +11,7 @@ namespace MEMORIALLOTEURB
             [global::System.Diagnostics.DebuggerNonUserCode()]
             get
             {
-                var ret = _CMDGERARMEMORIALDOCLSP;
-                return ret;
+                return _CMDGERARMEMORIALDOCLSP;
             }
 
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -40,8 +39,7 @@ namespace MEMORIALLOTEURB
             [global::System.Diagnostics.DebuggerNonUserCode()]
             get
             {
-                var ret = _CMDQUADROANALITICO;
-                return ret;
+                return _CMDQUADROANALITICO;
             }
 
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -69,8 +67,7 @@ namespace MEMORIALLOTEURB
             [global::System.Diagnostics.DebuggerNonUserCode()]
             get
             {
-                var ret = _CMDSALVARDADOS;
-                return ret;
+                return _CMDSALVARDADOS;
             }
 
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -98,8 +95,7 @@ namespace MEMORIALLOTEURB
             [global::System.Diagnostics.DebuggerNonUserCode()]
             get
             {
-                var ret = _CMDSELECIONARPOLILINHA;
-                return ret;
+                return _CMDSELECIONARPOLILINHA;
             }
 
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -127,8 +123,7 @@ namespace MEMORIALLOTEURB
             [global::System.Diagnostics.DebuggerNonUserCode()]
             get
             {
-                var ret = _CMDABRIRDADOS;
-                return ret;
+                return _CMDABRIRDADOS;
             }
 
             [global::System.Diagnostics.DebuggerNonUserCode()]
@@ -156,8 +151,7 @@ namespace MEMORIALLOTEURB
             [global::System.Diagnostics.DebuggerNonUserCode()]
             get
             {
-                var ret = _GRBOX4;
-                return ret;
+                return _GRBOX4;
             }
 
             [global::System.Diagnostics.DebuggerNonUserCode()]
